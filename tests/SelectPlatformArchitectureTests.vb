@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' Acts on the dialog as the mouse does: the cursor is put where the user's would be, and the
 ''' control under it raises the mouse event that Windows Forms would raise.
@@ -9,7 +7,7 @@ Public Class SelectPlatformArchitectureTests
     Private Shared ReadOnly Left As New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)
 
     Private Shared Sub Raise(ByVal ctrl As Control, ByVal onEvent As String, ByVal e As EventArgs)
-        GetType(Control).GetMethod(onEvent, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(ctrl, New Object() {e})
+        GetType(Control).GetMethod(onEvent, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(ctrl, New Object() {e})
     End Sub
 
     Private Shared Function Find(ByVal dialog As Form, ByVal name As String) As Control

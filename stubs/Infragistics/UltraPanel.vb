@@ -1,6 +1,5 @@
 ' Stand-in for Infragistics.Win.Misc.UltraPanel, which no registry here serves: only the members that
 ' the launcher calls, written from its callers.
-Imports System.Drawing.Drawing2D
 
 Namespace Win.Misc
 
@@ -60,7 +59,7 @@ Namespace Win.Misc
             MyBase.OnPaintBackground(e)
 
             If m_Appearance.BackGradientStyle = GradientStyle.Vertical Then
-                Using brush As New LinearGradientBrush(Me.ClientRectangle, m_Appearance.BackColor, m_Appearance.BackColor2, LinearGradientMode.Vertical)
+                Using brush As New Drawing2D.LinearGradientBrush(Me.ClientRectangle, m_Appearance.BackColor, m_Appearance.BackColor2, Drawing2D.LinearGradientMode.Vertical)
                     e.Graphics.FillRectangle(brush, Me.ClientRectangle)
                 End Using
             ElseIf Not m_Appearance.BackColor.IsEmpty Then
