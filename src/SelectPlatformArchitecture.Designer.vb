@@ -6,8 +6,8 @@ Partial Class SelectPlatformArchitecture
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         Try
-            If disposing AndAlso components IsNot Nothing Then
-                components.Dispose()
+            If disposing Then
+                If components IsNot Nothing Then components.Dispose()
 
                 '* Unregister the form's UIPanel
                 RemovePanel(upnl32bit)

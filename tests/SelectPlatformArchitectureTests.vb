@@ -40,6 +40,11 @@ Public Class SelectPlatformArchitectureTests
                 AssertLook(panel, Color.Empty, New Padding(0))
                 Assert.Equal(Color.White, panel.Appearance.BorderColor)
             Next
+
+            ' A disposed dialog leaves no handler on its panels.
+            dialog.Dispose()
+            Raise(panel.ClientArea, "OnMouseEnter", EventArgs.Empty)
+            AssertLook(panel, Color.Empty, New Padding(0))
         End Using
     End Sub
 
